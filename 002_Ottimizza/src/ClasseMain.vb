@@ -41,7 +41,7 @@ Module ClasseMain
         ' "C:\doc\a-tmp.pdf". The source file is left in place and the result stays in this file.
         Dim fileAppoggio As String = filePDF.Replace(".pdf", "-tmp.pdf")
 
-        Dim appPath As String = My.Application.Info.DirectoryPath & "\plop.exe "
+        Dim appPath As String = My.Application.Info.DirectoryPath & "\plop.exe"
 
         Try
             'ottimizzazione
@@ -84,7 +84,7 @@ Module ClasseMain
 
             With styleInfo
                 .Verb = "open"
-                .Arguments = "-mp -v " + parametroPdfa + " " + parametroPassword + """" + filePDF + """ """ + fileAppoggio + """"
+                .Arguments = "-mp -v " + parametroPdfa + " " + parametroPassword + " """ + filePDF + """ """ + fileAppoggio + """"
                 Debug.Print(appPath & " " & styleInfo.Arguments)
                 .WindowStyle = ProcessWindowStyle.Hidden
             End With
