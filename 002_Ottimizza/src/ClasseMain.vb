@@ -37,9 +37,9 @@ Module ClasseMain
 
         End Try
 
-        ' Every case-sensitive ".pdf" in the path gets the suffix, so "C:\doc\a.pdf" becomes
+        ' Every ".pdf" in the path, in any case, gets the suffix, so "C:\doc\a.PDF" becomes
         ' "C:\doc\a-tmp.pdf". The source file is left in place and the result stays in this file.
-        Dim fileAppoggio As String = filePDF.Replace(".pdf", "-tmp.pdf")
+        Dim fileAppoggio As String = Replace(filePDF, ".pdf", "-tmp.pdf", Compare:=CompareMethod.Text)
 
         Dim appPath As String = My.Application.Info.DirectoryPath & "\plop.exe"
 
@@ -94,10 +94,12 @@ Module ClasseMain
             With oProcessIt
                 .StartInfo = styleInfo
                 .Start()
-                ' The caller returns only after pdf2pdf has exited.
+                ' The caller returns only after pdf2pdf has exited, with its exit code.
                 .WaitForExit()
+                Environment.ExitCode = .ExitCode
             End With
         Catch ex As Exception
+            Environment.ExitCode = 1
             MsgBox("errore conversione PFDA", vbExclamation)
         End Try
     End Sub

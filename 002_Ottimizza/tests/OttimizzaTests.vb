@@ -54,12 +54,13 @@ Public Class OttimizzaTests
     End Sub
 
     <Theory>
-    <InlineData("")>
-    <InlineData("""-param"" ")>
-    <InlineData("""-param"" ""ignorato"" ")>
-    Public Sub CompressioneArrivaAlRifiutoDellaLicenzaDiPlop(ByVal parametri As String)
+    <InlineData("", "fattura.pdf", "fattura-tmp.pdf")>
+    <InlineData("""-param"" ", "fattura.pdf", "fattura-tmp.pdf")>
+    <InlineData("""-param"" ""ignorato"" ", "fattura.pdf", "fattura-tmp.pdf")>
+    <InlineData("", "FATTURA.PDF", "FATTURA-tmp.pdf")>
+    Public Sub CompressioneArrivaAlRifiutoDellaLicenzaDiPlop(ByVal parametri As String, ByVal nome As String, ByVal appoggio As String)
         Dim cartellaTest As String = CartellaNuova()
-        Dim filePDF As String = Path.Combine(cartellaTest, "fattura.pdf")
+        Dim filePDF As String = Path.Combine(cartellaTest, nome)
         CreaPdf(filePDF, "")
         Dim originale As Byte() = File.ReadAllBytes(filePDF)
         Dim codice As Integer
@@ -67,7 +68,7 @@ Public Class OttimizzaTests
         Dim errori As String = Ottimizza(parametri & """" & filePDF & """", codice)
 
         Assert.Contains("licence key refused", errori)
-        Assert.Contains("""" & Path.Combine(cartellaTest, "fattura-tmp.pdf") & """", errori)
+        Assert.Contains("""" & Path.Combine(cartellaTest, appoggio) & """", errori)
         Assert.Equal(originale, File.ReadAllBytes(filePDF))
         Assert.Equal({filePDF}, Directory.GetFiles(cartellaTest))
         Assert.Equal(0, codice)
