@@ -7,17 +7,17 @@ Module ClasseMain
         ' One or two arguments mean compression, and four mean PDF/A conversion. Any other count
         ' only shows the warning.
         If Args.Length = 1 Then
-            Ottimizza("", Args(0).ToString)
+            Ottimizza("", Args(0))
 
         ElseIf Args.Length = 2 Then
-            Ottimizza(Args(0).ToString, Args(1).ToString)
+            Ottimizza(Args(0), Args(1))
 
         ElseIf Args.Length = 3 Then
             ' With three arguments the middle one is never read.
-            Ottimizza(Args(0).ToString, Args(2).ToString)
+            Ottimizza(Args(0), Args(2))
 
         ElseIf Args.Length = 4 Then
-            ConvertiPDFA(Args(0).ToString, Args(1).ToString, Args(2).ToString, Args(3).ToString)
+            ConvertiPDFA(Args(0), Args(1), Args(2), Args(3))
         Else
             MsgBox("Sintassi non corretta nella chiamata del metodo Ottimizza.exe", vbExclamation)
         End If
