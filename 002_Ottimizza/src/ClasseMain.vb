@@ -45,9 +45,9 @@ Module ClasseMain
 
         Try
             'ottimizzazione
-            Dim styleInfo As New ProcessStartInfo(appPath)
+            Dim startInfo As New ProcessStartInfo(appPath)
 
-            With styleInfo
+            With startInfo
                 .Verb = "open"
                 .Arguments = " --plopopt ""license=YOUR-PLOP-LICENSE-KEY "" --outfile """ + fileAppoggio + """ """ + filePDF + """"
                 .WindowStyle = ProcessWindowStyle.Hidden
@@ -55,7 +55,7 @@ Module ClasseMain
 
             Dim oProcessIt As New Process
             With oProcessIt
-                .StartInfo = styleInfo
+                .StartInfo = startInfo
                 .Start()
                 ' Blocks until plop exits, because the temp file must be fully written before it
                 ' is loaded below.
@@ -80,19 +80,19 @@ Module ClasseMain
         Dim appPath As String = My.Application.Info.DirectoryPath & "\pdf2pdf.exe"
 
         Try
-            Dim styleInfo As New ProcessStartInfo(appPath)
+            Dim startInfo As New ProcessStartInfo(appPath)
 
-            With styleInfo
+            With startInfo
                 .Verb = "open"
                 .Arguments = "-mp -v " + parametroPdfa + " " + parametroPassword + " """ + filePDF + """ """ + fileAppoggio + """"
-                Debug.Print(appPath & " " & styleInfo.Arguments)
+                Debug.Print(appPath & " " & startInfo.Arguments)
                 .WindowStyle = ProcessWindowStyle.Hidden
             End With
 
             Dim oProcessIt As New Process
 
             With oProcessIt
-                .StartInfo = styleInfo
+                .StartInfo = startInfo
                 .Start()
                 ' The caller returns only after pdf2pdf has exited, with its exit code.
                 .WaitForExit()
