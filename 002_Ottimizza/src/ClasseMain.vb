@@ -4,7 +4,7 @@ Module ClasseMain
 
     Sub Main(ByVal ParamArray Args() As String)
 
-        ' One or two arguments mean compression, and four mean PDF/A conversion. Any other count
+        ' One to three arguments mean compression, and four mean PDF/A conversion. Any other count
         ' only shows the warning.
         If Args.Length = 1 Then
             Ottimizza("", Args(0))
