@@ -24,9 +24,7 @@ namespace AxcsXImage {
       // exception whether a read or a write came too early. Keep the name string equal to the
       // property name, since it is the only clue the exception gives.
       set{ if (ocx==null) throw new InvalidActiveXStateException("TextFontBold", ActiveXInvokeKind.PropertySet);
-        // The value is already bool, so the cast does nothing. It mirrors the getter's pattern
-        // across all accessors.
-        ocx.TextFontBold = (bool)value;
+        ocx.TextFontBold = value;
       }
     }
 
@@ -38,7 +36,7 @@ namespace AxcsXImage {
         return (bool)(ocx.TextFontItalic);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("TextFontItalic", ActiveXInvokeKind.PropertySet);
-        ocx.TextFontItalic = (bool)value;
+        ocx.TextFontItalic = value;
       }
     }
 
@@ -55,7 +53,7 @@ namespace AxcsXImage {
         return (double)(ocx.BlankBorder);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("BlankBorder", ActiveXInvokeKind.PropertySet);
-        ocx.BlankBorder = (double)value;
+        ocx.BlankBorder = value;
       }
     }
 
@@ -71,7 +69,7 @@ namespace AxcsXImage {
         return (bool)(ocx.TwainAutoBorder);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("TwainAutoBorder", ActiveXInvokeKind.PropertySet);
-        ocx.TwainAutoBorder = (bool)value;
+        ocx.TwainAutoBorder = value;
       }
     }
 
@@ -88,7 +86,7 @@ namespace AxcsXImage {
         return (int)(ocx.HTTPTimeout);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("HTTPTimeout", ActiveXInvokeKind.PropertySet);
-        ocx.HTTPTimeout = (int)value;
+        ocx.HTTPTimeout = value;
       }
     }
 
@@ -103,7 +101,7 @@ namespace AxcsXImage {
         return (bool)(ocx.FFO_Marked);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_Marked", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_Marked = (bool)value;
+        ocx.FFO_Marked = value;
       }
     }
 
@@ -114,7 +112,7 @@ namespace AxcsXImage {
         return (bool)(ocx.FFO_MarkedDefined);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_MarkedDefined", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_MarkedDefined = (bool)value;
+        ocx.FFO_MarkedDefined = value;
       }
     }
 
@@ -128,7 +126,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_CiAdrExtAdr);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_CiAdrExtAdr", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_CiAdrExtAdr = (string)value;
+        ocx.FFO_CiAdrExtAdr = value;
       }
     }
 
@@ -140,7 +138,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_CiAdrCity);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_CiAdrCity", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_CiAdrCity = (string)value;
+        ocx.FFO_CiAdrCity = value;
       }
     }
 
@@ -152,7 +150,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_CiAdrRegion);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_CiAdrRegion", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_CiAdrRegion = (string)value;
+        ocx.FFO_CiAdrRegion = value;
       }
     }
 
@@ -164,7 +162,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_CiAdrCtry);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_CiAdrCtry", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_CiAdrCtry = (string)value;
+        ocx.FFO_CiAdrCtry = value;
       }
     }
 
@@ -176,7 +174,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_CiAdrPcode);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_CiAdrPcode", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_CiAdrPcode = (string)value;
+        ocx.FFO_CiAdrPcode = value;
       }
     }
 
@@ -188,7 +186,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_CiTelWork);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_CiTelWork", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_CiTelWork = (string)value;
+        ocx.FFO_CiTelWork = value;
       }
     }
 
@@ -200,7 +198,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_CiEmailWork);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_CiEmailWork", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_CiEmailWork = (string)value;
+        ocx.FFO_CiEmailWork = value;
       }
     }
 
@@ -212,7 +210,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_CiUrlWork);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_CiUrlWork", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_CiUrlWork = (string)value;
+        ocx.FFO_CiUrlWork = value;
       }
     }
 
@@ -238,7 +236,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_IntellectualGenre);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_IntellectualGenre", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_IntellectualGenre = (string)value;
+        ocx.FFO_IntellectualGenre = value;
       }
     }
 
@@ -250,7 +248,7 @@ namespace AxcsXImage {
         return (string)(ocx.FFO_RightsUsageTerms);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("FFO_RightsUsageTerms", ActiveXInvokeKind.PropertySet);
-        ocx.FFO_RightsUsageTerms = (string)value;
+        ocx.FFO_RightsUsageTerms = value;
       }
     }
 
@@ -296,7 +294,7 @@ namespace AxcsXImage {
         return (bool)(ocx.KeepXMP);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("KeepXMP", ActiveXInvokeKind.PropertySet);
-        ocx.KeepXMP = (bool)value;
+        ocx.KeepXMP = value;
       }
     }
 
@@ -308,7 +306,7 @@ namespace AxcsXImage {
         return (bool)(ocx.XMPPriority);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("XMPPriority", ActiveXInvokeKind.PropertySet);
-        ocx.XMPPriority = (bool)value;
+        ocx.XMPPriority = value;
       }
     }
 
@@ -320,7 +318,7 @@ namespace AxcsXImage {
         return (bool)(ocx.MouseSelectToEdge);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("MouseSelectToEdge", ActiveXInvokeKind.PropertySet);
-        ocx.MouseSelectToEdge = (bool)value;
+        ocx.MouseSelectToEdge = value;
       }
     }
 
@@ -332,7 +330,7 @@ namespace AxcsXImage {
         return (string)(ocx.PDFTitle);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("PDFTitle", ActiveXInvokeKind.PropertySet);
-        ocx.PDFTitle = (string)value;
+        ocx.PDFTitle = value;
       }
     }
 
@@ -344,7 +342,7 @@ namespace AxcsXImage {
         return (string)(ocx.PDFSubject);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("PDFSubject", ActiveXInvokeKind.PropertySet);
-        ocx.PDFSubject = (string)value;
+        ocx.PDFSubject = value;
       }
     }
 
@@ -356,7 +354,7 @@ namespace AxcsXImage {
         return (string)(ocx.PDFAuthor);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("PDFAuthor", ActiveXInvokeKind.PropertySet);
-        ocx.PDFAuthor = (string)value;
+        ocx.PDFAuthor = value;
       }
     }
 
@@ -368,7 +366,7 @@ namespace AxcsXImage {
         return (string)(ocx.PDFKeywords);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("PDFKeywords", ActiveXInvokeKind.PropertySet);
-        ocx.PDFKeywords = (string)value;
+        ocx.PDFKeywords = value;
       }
     }
 
@@ -393,7 +391,7 @@ namespace AxcsXImage {
         return (int)(ocx.DeskewMaxAngle);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("DeskewMaxAngle", ActiveXInvokeKind.PropertySet);
-        ocx.DeskewMaxAngle = (int)value;
+        ocx.DeskewMaxAngle = value;
       }
     }
 
@@ -405,7 +403,7 @@ namespace AxcsXImage {
         return (bool)(ocx.DetectBorderWhite);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("DetectBorderWhite", ActiveXInvokeKind.PropertySet);
-        ocx.DetectBorderWhite = (bool)value;
+        ocx.DetectBorderWhite = value;
       }
     }
 
@@ -420,7 +418,7 @@ namespace AxcsXImage {
         return (string)(ocx.XP_Title);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("XP_Title", ActiveXInvokeKind.PropertySet);
-        ocx.XP_Title = (string)value;
+        ocx.XP_Title = value;
       }
     }
 
@@ -432,7 +430,7 @@ namespace AxcsXImage {
         return (string)(ocx.XP_Comments);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("XP_Comments", ActiveXInvokeKind.PropertySet);
-        ocx.XP_Comments = (string)value;
+        ocx.XP_Comments = value;
       }
     }
 
@@ -444,7 +442,7 @@ namespace AxcsXImage {
         return (string)(ocx.XP_Keywords);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("XP_Keywords", ActiveXInvokeKind.PropertySet);
-        ocx.XP_Keywords = (string)value;
+        ocx.XP_Keywords = value;
       }
     }
 
@@ -456,7 +454,7 @@ namespace AxcsXImage {
         return (string)(ocx.XP_Author);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("XP_Author", ActiveXInvokeKind.PropertySet);
-        ocx.XP_Author = (string)value;
+        ocx.XP_Author = value;
       }
     }
 
@@ -468,7 +466,7 @@ namespace AxcsXImage {
         return (string)(ocx.XP_Subject);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("XP_Subject", ActiveXInvokeKind.PropertySet);
-        ocx.XP_Subject = (string)value;
+        ocx.XP_Subject = value;
       }
     }
 
@@ -483,7 +481,7 @@ namespace AxcsXImage {
         return (bool)(ocx.TwainMICREnabled);
       }
       set{ if (ocx==null) throw new InvalidActiveXStateException("TwainMICREnabled", ActiveXInvokeKind.PropertySet);
-        ocx.TwainMICREnabled = (bool)value;
+        ocx.TwainMICREnabled = value;
       }
     }
 
@@ -511,7 +509,7 @@ namespace AxcsXImage {
       // The setter writes straight through to ocx. Because this property is visible in the grid
       // but not serialized, a value entered there at design time is lost on the next load.
       set{ if (ocx==null) throw new InvalidActiveXStateException("DragDropActive", ActiveXInvokeKind.PropertySet);
-        ocx.DragDropActive = (bool)value;
+        ocx.DragDropActive = value;
       }
     }
   }
